@@ -29,3 +29,19 @@ Public Class JobSaveTests
         End Using
     End Sub
 End Class
+
+Public Class ErrorTests
+    <Fact>
+    Public Sub AnInsertTheDatabaseRefusesIsLoggedAndReturns()
+        Dim strCs2Was As String = strCs2
+        Dim strEmpty As String = IO.Path.GetTempFileName()
+        strCs2 = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & strEmpty
+        Try
+            SUB_INSERT_JOB_GENERAL(New ST_JOB_GENERAL With {.str求人番号 = "13010-99999901"})
+        Finally
+            strCs2 = strCs2Was
+        End Try
+        Dim strLast As String = IO.File.ReadAllLines(strErrLog).Last()
+        Assert.Matches("^.+\tMD_SUB_SQL_INSERT\tSUB_INSERT_JOB_GENERAL\t\d+\t.*T_JOB_GENERAL", strLast)
+    End Sub
+End Class
