@@ -1793,9 +1793,8 @@ ERR_TRAP:
         Dim namedItems As Object = objO.Document.GetElementsByName("kjKbnRadioBtn")
 
 
-        ' The loop starts at index 1, so the first element of the group is never examined. If that
-        ' element is the checked one, the result is "".
-        For intI As Integer = 1 To namedItems.length - 1
+        ' Every element of the group is examined, from the first.
+        For intI As Integer = 0 To namedItems.length - 1
             ' If more than one entry reports checked, the last one wins because each match
             ' overwrites strTmp. checked and value are late bound on Object.
             If namedItems(intI).checked Then

@@ -155,11 +155,15 @@ Namespace Gecko.DOM
             End Get
         End Property
 
-        ' A submit input submits its form with its own name=value, as a browser does; any other
-        ' input takes the click as AngleSharp does (a radio button is checked).
+        ' As in a browser: a submit input submits its form with its own name=value, a radio button
+        ' is checked and the others of its group are not; any other input takes AngleSharp's click.
         Public Sub Click()
             If objInput.Type = "submit" AndAlso objInput.Form IsNot Nothing Then
                 GeckoFormElement.Submit(objBrowser, objInput.Form, objInput)
+            ElseIf objInput.Type = "radio" Then
+                For Each objR As IHtmlInputElement In objInput.Owner.GetElementsByName(objInput.Name).OfType(Of IHtmlInputElement)()
+                    objR.IsChecked = objR Is objInput
+                Next
             Else
                 objInput.DoClick()
             End If

@@ -1,6 +1,6 @@
 ' Stand-in for the Gecko engine's browser control (Geckofx is not served here and is a renderer):
 ' a WinForms control that renders nothing. Loading, the DOM and form submission are handed on to
-' AngleSharp; the load events are raised on the control's thread, as a browser does.
+' AngleSharp; the load events come from the message loop, as a browser's do.
 Imports AngleSharp
 Imports AngleSharp.Dom
 
@@ -28,13 +28,19 @@ Namespace Gecko
             End If
         End Sub
 
-        ' Starts a navigation: Navigating now, the page is fetched in the background, and the
-        ' other events follow on this control's thread once it is there, failed or not.
+        ' Starts a navigation: Navigating now; the page is fetched in the background, and the
+        ' other events follow from the message loop once it is there, failed or not.
         Friend Sub Load(fncOpen As Func(Of IBrowsingContext, Task(Of IDocument)))
-            If Not IsHandleCreated Then CreateHandle()
             _IsBusy = True
             RaiseEvent Navigating(Me, EventArgs.Empty)
-            Task.Run(Function() fncOpen(objContext)).ContinueWith(Sub(t) BeginInvoke(New Action(Of Task(Of IDocument))(AddressOf Loaded), t))
+            Dim objTask As Task(Of IDocument) = Task.Run(Function() fncOpen(objContext))
+            Dim objTimer As New Timer With {.Interval = 10}
+            AddHandler objTimer.Tick, Sub()
+                                          If Not objTask.IsCompleted Then Exit Sub
+                                          objTimer.Dispose()
+                                          Loaded(objTask)
+                                      End Sub
+            objTimer.Start()
         End Sub
 
         Private Sub Loaded(t As Task(Of IDocument))
