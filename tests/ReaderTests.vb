@@ -7,7 +7,8 @@ Public Class ReaderTests
             SUB_GWB_CHK(FNC_URL_INPUT(objF.GWB_JOB, FNC_SAMPLE_URL("13080-11122201")), 1)
             Assert.Equal("正社員以外", FNC_雇用形態(objF.GWB_JOB))
             Assert.Equal("就業場所" & vbCrLf & "事業所所在地と同じ" & vbCrLf & "東京都文京区後楽１－９－２０", FNC_就業場所(objF.GWB_JOB))
-            Assert.Equal("", FNC_GET_PDF_URL(objF.GWB_JOB).Replace("https://www.hellowork.mhlw.go.jp/kensaku/GECA110020.do?&kyujinhyoBtn=%E6%B1%82%E4%BA%BA%E7%A5%A8%E3%82%92%E8%A1%A8%E7%A4%BA&kJNo=1308011122201&kJKbn=1&screenId=GECA110020&maba_vrbs=infTkRiyoDantaiBtn&preCheckFlg=false", ""))
+            ' The empty kSNo is left out.
+            Assert.Equal("https://www.hellowork.mhlw.go.jp/kensaku/GECA110020.do?&kyujinhyoBtn=%E6%B1%82%E4%BA%BA%E7%A5%A8%E3%82%92%E8%A1%A8%E7%A4%BA&kJNo=1308011122201&kJKbn=1&screenId=GECA110020&maba_vrbs=infTkRiyoDantaiBtn&preCheckFlg=false", FNC_GET_PDF_URL(objF.GWB_JOB))
 
             ' The licence pairs, each after an empty line, then the other licence values.
             SUB_GWB_CHK(FNC_URL_INPUT(objF.GWB_JOB, FNC_SAMPLE_URL("13010-12345601")), 1)
