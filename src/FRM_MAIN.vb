@@ -27,6 +27,7 @@ Err:
         On Error GoTo Err
 
         Dim intPageTotal As Integer
+        Dim strHtml As String
         SUB_DISP_NUM_CHANGE(GWB_LIST, CMB_DISP_NUM.SelectedIndex)
         SUB_GWB_CHK(GWB_LIST, 0)
         SUB_SORT_CHANGE(GWB_LIST, CMB_SORT.SelectedIndex)
@@ -35,9 +36,10 @@ Err:
 
         Do
             '一覧の画面でなくなったら終了
-            If FNC_PAGE_CHK(FNC_GET_HTML(GWB_LIST)) Then Exit Do
+            strHtml = FNC_GET_HTML(GWB_LIST)
+            If FNC_PAGE_CHK(strHtml) Then Exit Do
             'ページの求人を順に開いて保存
-            For Each objM As Match In Regex.Matches(FNC_GET_HTML(GWB_LIST), "<a href=""([^""]+)"">詳細を表示</a>")
+            For Each objM As Match In Regex.Matches(strHtml, "<a href=""([^""]+)"">詳細を表示</a>")
                 LBL_STATUS.Text = FNC_GET_NOW_PAGE(GWB_LIST) & "/" & intPageTotal & "ページ　" & objM.Groups(1).Value
                 SUB_GWB_CHK(FNC_URL_INPUT(GWB_JOB, objM.Groups(1).Value), 1)
                 SUB_JOB_GENERAL_WRITE(GWB_JOB)
