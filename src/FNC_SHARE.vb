@@ -53,12 +53,14 @@ catchL0:
 catchL0:
         SUB_ERROR_CHK("MD_FNC_SHARE", "FNC_PAGE_TOTAL", Err.Number, Err.Description, Nothing)
     End Function
-    Function FNC_NS(strS1 As String, strS2 As String) As String
+    Function FNC_NS(strS1 As String, objC As System.Data.OleDb.OleDbCommand) As String
         On Error GoTo catchL0
 
-        ' Empty input gives the bare word Null; otherwise strS2 wraps both sides, as 'abc' for abc
-        ' and a quote.
-        If strS1 = "" Then Return "Null" Else Return strS2 & strS1 & strS2
+        ' Empty input gives the bare word Null; otherwise the value goes to objC as a parameter and
+        ' its place in the SQL is the mark ?.
+        If strS1 = "" Then Return "Null"
+        objC.Parameters.AddWithValue("?", strS1)
+        Return "?"
 
 catchL0:
         SUB_ERROR_CHK("MD_FNC_SHARE", "FNC_NS", Err.Number, Err.Description, Nothing)

@@ -14,6 +14,8 @@ Public Class JobSaveTests
         Dim objR As DataRow = objT.Rows(0)
         Assert.Equal("27010-98765401", objR("求人番号"))
         Assert.Equal("パート労働者" & vbCrLf & "正社員以外の名称" & vbCrLf & "パートタイマー" & vbCrLf & "正社員登用の有無" & vbCrLf & "なし", objR("雇用形態"))
+        ' A value with a quote is saved as it is.
+        Assert.Equal("創業40年、地域に根ざした商社です。Smith's Bakery の代理店です。", objR("会社の特長"))
         Assert.False(IsDBNull(objR("更新日")))
         Assert.True(IsDBNull(objR("ホームページ")))
     End Sub
