@@ -225,6 +225,7 @@ Module SUB_SQL_INSERT
 
         Exit Sub
 Err:
+        If Not objB Is Nothing Then objB.Close()
         Call SUB_ERROR_CHK("MD_SUB_SQL_INSERT", "SUB_INSERT_JOB_GENERAL", Err.Number, Err.Description, Nothing)
     End Sub
 
