@@ -108,9 +108,9 @@ catchL0:
         Dim conv() As Byte = System.Text.Encoding.UTF8.GetBytes(strS)
 
         For i = 0 To conv.Length - 1
-            ' Each UTF-8 byte becomes % plus its hex digits, so one multibyte character yields
+            ' Each UTF-8 byte becomes % plus its two hex digits, so one multibyte character yields
             ' several.
-            strStr &= "%" & Hex(conv(i))
+            strStr &= "%" & Right("0" & Hex(conv(i)), 2)
         Next
 
         Return strStr

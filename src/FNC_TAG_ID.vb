@@ -1575,7 +1575,7 @@ ERR_TRAP:
             strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
         End If
         '最終行の改行コード削除
-        strTmp = FNC_DEL_LAST_CRLF(strTmp)
+        If strKaigyousuruKaigyousu_id_テスト <> "" Then strTmp = FNC_DEL_LAST_CRLF(strTmp)
 
         strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_nensho2")
         If strKaigyousuruKaigyousu_id_テスト <> "" Then
@@ -1587,7 +1587,7 @@ ERR_TRAP:
             strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
         End If
         '最終行の改行コード削除
-        strTmp = FNC_DEL_LAST_CRLF(strTmp)
+        If strKaigyousuruKaigyousu_id_テスト <> "" Then strTmp = FNC_DEL_LAST_CRLF(strTmp)
 
         strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_nensho3")
         If strKaigyousuruKaigyousu_id_テスト <> "" Then
