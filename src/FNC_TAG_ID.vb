@@ -44,17 +44,17 @@ ERR_TRAP:
         ' the result is just "B".
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_szciYbn")
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_szciYbn")
         ' This test is False both for "" (the element is absent or empty) and for Nothing (the
         ' lookup errored).
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_szci")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_szci")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -100,27 +100,27 @@ ERR_TRAP:
         ' without its value. The order of the blocks follows the order of the lookups.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_koyoKeitai")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_koyoKeitai")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_koyoKeitaiSsinIgaiNoMeisho")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_koyoKeitaiSsinIgaiNoMeisho")
+        If strValue <> "" Then
             ' Example: if only ID_koyoKeitai = "X" and ID_koyoKeitaiSsinNoUmu = "Y" are set, the
             ' result is "X", "正社員登用の有無", "Y" on three lines.
             strTmp += "正社員以外の名称" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_koyoKeitaiSsinNoUmu")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_koyoKeitaiSsinNoUmu")
+        If strValue <> "" Then
             strTmp += "正社員登用の有無" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_koyoKeitaiSsinJisseki")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_koyoKeitaiSsinJisseki")
+        If strValue <> "" Then
             strTmp += "正社員登用の実績（過去３年間）" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_雇用形態 = FNC_DEL_LAST_CRLF(strTmp)
@@ -140,16 +140,16 @@ ERR_TRAP:
         ' empty.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_hakenUkeoiToShgKeitai")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_hakenUkeoiToShgKeitai")
+        If strValue <> "" Then
             strTmp += "就業形態" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_hakenUkeoiToRdsha")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_hakenUkeoiToRdsha")
+        If strValue <> "" Then
             strTmp += "労働者派遣事業の許可番号" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_派遣_請負等 = FNC_DEL_LAST_CRLF(strTmp)
@@ -169,31 +169,31 @@ ERR_TRAP:
         ' ID_koyoKikanYMD). They are followed by the two labelled contract renewal values.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_koyoKikan")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_koyoKikan")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_koyoKikanSu")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_koyoKikanSu")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_koyoKikanYMD")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_koyoKikanYMD")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_koyoKikanKeiyakuKsnNoKnsi")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_koyoKikanKeiyakuKsnNoKnsi")
+        If strValue <> "" Then
             strTmp += "契約更新の可能性" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_koyoKikanKeiyakuKsnNoJkn")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_koyoKikanKeiyakuKsnNoJkn")
+        If strValue <> "" Then
             strTmp += "契約更新の条件" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_雇用期間 = FNC_DEL_LAST_CRLF(strTmp)
@@ -214,57 +214,57 @@ ERR_TRAP:
         ' separate them from their label. The later items each carry their own label.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shgBs")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shgBs")
+        If strValue <> "" Then
             strTmp += "就業場所" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shgBsYubinNo")
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shgBsYubinNo")
         ' Unlabelled. If ID_shgBs is empty, this line opens the text with no heading.
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shgBsJusho")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shgBsJusho")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shgBsTkjk")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shgBsTkjk")
+        If strValue <> "" Then
             strTmp += "就業場所に関する特記事項" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shgBsMyorEki")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shgBsMyorEki")
+        If strValue <> "" Then
             strTmp += "最寄り駅" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shgBsKotsuShudan")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shgBsKotsuShudan")
+        If strValue <> "" Then
             strTmp += "最寄り駅から就業場所までの交通手段" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shgBsShyoJn")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shgBsShyoJn")
+        If strValue <> "" Then
             strTmp += "所要時間" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shgBsZaiKinmu")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shgBsZaiKinmu")
+        If strValue <> "" Then
             strTmp += "在宅勤務" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shgBsKitsuTsak")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shgBsKitsuTsak")
+        If strValue <> "" Then
             strTmp += "屋内の受動喫煙対策" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shgBsKitsuTsakTkjk")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shgBsKitsuTsakTkjk")
+        If strValue <> "" Then
             strTmp += "屋内の受動喫煙対策に関する特記事項" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_就業場所 = FNC_DEL_LAST_CRLF(strTmp)
@@ -283,16 +283,16 @@ ERR_TRAP:
         ' Both values are labelled. Either one may appear alone.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_mycarTskn")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_mycarTskn")
+        If strValue <> "" Then
             strTmp += "マイカー通勤" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_mycarTsknChushaUmu")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_mycarTsknChushaUmu")
+        If strValue <> "" Then
             strTmp += "駐車場の有無" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_マイカー通勤 = FNC_DEL_LAST_CRLF(strTmp)
@@ -311,16 +311,16 @@ ERR_TRAP:
         ' Both values are labelled. Either one may appear alone.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_tenkinNoKnsi")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_tenkinNoKnsi")
+        If strValue <> "" Then
             strTmp += "転勤の可能性の有無" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_tenkinNoKnsiTenkinHanni")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_tenkinNoKnsiTenkinHanni")
+        If strValue <> "" Then
             strTmp += "転勤範囲" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_転勤の可能性 = FNC_DEL_LAST_CRLF(strTmp)
@@ -338,26 +338,26 @@ ERR_TRAP:
         ' All four age restriction values are labelled, and each is written only when present.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_nenreiSegn")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_nenreiSegn")
+        If strValue <> "" Then
             strTmp += "年齢制限" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_nenreiSegnHanni")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_nenreiSegnHanni")
+        If strValue <> "" Then
             strTmp += "年齢制限範囲" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_nenreiSegnGaitoJiyu")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_nenreiSegnGaitoJiyu")
+        If strValue <> "" Then
             strTmp += "年齢制限該当事由" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_nenreiSegnNoRy")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_nenreiSegnNoRy")
+        If strValue <> "" Then
             strTmp += "年齢制限の理由" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_年齢 = FNC_DEL_LAST_CRLF(strTmp)
@@ -375,20 +375,20 @@ ERR_TRAP:
         ' Three unlabelled values, one per line, in lookup order.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_grki")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_grki")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_grkiIjo")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_grkiIjo")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_grkiSnkNi")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_grkiSnkNi")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_学歴 = FNC_DEL_LAST_CRLF(strTmp)
@@ -407,16 +407,16 @@ ERR_TRAP:
         ' first value is empty it stands alone with no heading.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_hynaKiknt")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_hynaKiknt")
+        If strValue <> "" Then
             strTmp += "必要な経験・知識・技能等" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_hynaKikntShsi")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_hynaKikntShsi")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -436,17 +436,17 @@ ERR_TRAP:
         ' name instead of by id.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_hynaMenkyoSkku")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_hynaMenkyoSkku")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_MenkyoSkkuMeisho")
+        strValue = FNC_GetElementById_TextContent(objO, "ID_MenkyoSkkuMeisho")
         ' The text of ID_MenkyoSkkuMeisho serves only as a presence test and is never added to the
         ' result. The list entries come from the elements named "MenkyoSkkuMeisho" and
         ' "MenkyoSkkuSel".
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        If strValue <> "" Then
             strTmp += "免許・資格名" & vbCrLf
             ' Declared As Object, so length and the index calls are resolved at run time. This
             ' relies on late binding being allowed in this project.
@@ -467,19 +467,19 @@ ERR_TRAP:
 
         ' The remaining three values are unlabelled and are appended after the list in fixed
         ' order.
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_sNtaMenkyoSkku")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_sNtaMenkyoSkku")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_MenkyoSkkuNyuryoku")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_MenkyoSkkuNyuryoku")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_FutsuMenkyo")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_FutsuMenkyo")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -499,28 +499,28 @@ ERR_TRAP:
         ' ID_trialKikan has no label. The length and the working condition values are labelled.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_trialKikan")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_trialKikan")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_trialKikanKikan")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_trialKikanKikan")
+        If strValue <> "" Then
             strTmp += "期間" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_trialKikanChuuNoRodoJkn")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_trialKikanChuuNoRodoJkn")
+        If strValue <> "" Then
             strTmp += "試用期間中の労働条件" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_trialKikanChuuNoRodoJknNoNy")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_trialKikanChuuNoRodoJknNoNy")
+        If strValue <> "" Then
             strTmp += "試用期間中の労働条件の内容" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -540,11 +540,11 @@ ERR_TRAP:
         ' A single labelled value. The result is "" when the element is absent or empty.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_khky")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_khky")
+        If strValue <> "" Then
             strTmp += "基本給（月額平均）又は時間額" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_基本給_ａ = FNC_DEL_LAST_CRLF(strTmp)
@@ -563,21 +563,21 @@ ERR_TRAP:
         ' Two unlabelled values, then the labelled note.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_koteiZngyKbn")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_koteiZngyKbn")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_koteiZngy")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_koteiZngy")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_koteiZngyTkjk")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_koteiZngyTkjk")
+        If strValue <> "" Then
             strTmp += "固定残業代に関する特記事項" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_固定残業代_ｃ = FNC_DEL_LAST_CRLF(strTmp)
@@ -595,21 +595,21 @@ ERR_TRAP:
         ' Two unlabelled values, then the labelled "その他の内容".
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_chgnKeitaiToKbn")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_chgnKeitaiToKbn")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_chgnKeitaiTo")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_chgnKeitaiTo")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_chgnKeitaiToSntaNy")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_chgnKeitaiToSntaNy")
+        If strValue <> "" Then
             strTmp += "その他の内容" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_賃金形態等 = FNC_DEL_LAST_CRLF(strTmp)
@@ -629,20 +629,20 @@ ERR_TRAP:
         ' Three unlabelled values, one per line.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_tsknTat")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_tsknTat")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_tsknTatTsuki")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_tsknTatTsuki")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_tsknTatKingaku")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_tsknTatKingaku")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -662,21 +662,21 @@ ERR_TRAP:
         ' ID_chgnSkbi has no label. The monthly day and the other closing day values are labelled.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_chgnSkbi")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_chgnSkbi")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_chgnSkbiMitk")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_chgnSkbiMitk")
+        If strValue <> "" Then
             strTmp += "毎月" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_chgnSkbiSntaNoSkbi")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_chgnSkbiSntaNoSkbi")
+        If strValue <> "" Then
             strTmp += "その他の締切日" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_賃金締切日 = FNC_DEL_LAST_CRLF(strTmp)
@@ -694,28 +694,28 @@ ERR_TRAP:
         ' ID_chgnSrbi has no label. The month, day and other payment day values are labelled.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_chgnSrbi")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_chgnSrbi")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_chgnSrbiTsuki")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_chgnSrbiTsuki")
+        If strValue <> "" Then
             strTmp += "支払月" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_chgnSrbiHi")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_chgnSrbiHi")
+        If strValue <> "" Then
             strTmp += "支払日" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_chgnSrbiSnta")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_chgnSrbiSnta")
+        If strValue <> "" Then
             strTmp += "その他の支払日" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -735,23 +735,23 @@ ERR_TRAP:
         ' All three pay raise values are labelled.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shokyuSd")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shokyuSd")
+        If strValue <> "" Then
             strTmp += "昇給制度" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shokyuMaeNendoJisseki")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shokyuMaeNendoJisseki")
+        If strValue <> "" Then
             strTmp += "昇給（前年度実績）" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_sokkgSkrt")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_sokkgSkrt")
+        If strValue <> "" Then
             strTmp += "昇給金額/ 昇給率" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -770,29 +770,29 @@ ERR_TRAP:
         ' All four bonus values are labelled.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shoyoSdNoUmu")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shoyoSdNoUmu")
+        If strValue <> "" Then
             strTmp += "賞与制度の有無" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shoyoMaeNendoUmu")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shoyoMaeNendoUmu")
+        If strValue <> "" Then
             strTmp += "賞与（前年度実績）の有無" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shoyoMaeNendKaisu")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shoyoMaeNendKaisu")
+        If strValue <> "" Then
             strTmp += "賞与（前年度実績）の回数" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shoyoKingaku")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shoyoKingaku")
+        If strValue <> "" Then
             strTmp += "賞与金額" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -813,41 +813,41 @@ ERR_TRAP:
         ' alternative and the notes are labelled, and each is written only when present.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shgJn")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shgJn")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_henkeiRdTani")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_henkeiRdTani")
+        If strValue <> "" Then
             strTmp += "変形労働時間制の単位" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shgJn1")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shgJn1")
+        If strValue <> "" Then
             strTmp += "就業時間１" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shgJn2")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shgJn2")
+        If strValue <> "" Then
             strTmp += "就業時間２" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shgJn3")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shgJn3")
+        If strValue <> "" Then
             strTmp += "就業時間３" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shgJnOr")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shgJnOr")
+        If strValue <> "" Then
             strTmp += "又は" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shgJiknTkjk")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shgJiknTkjk")
+        If strValue <> "" Then
             strTmp += "就業時間に関する特記事項" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_就業時間 = FNC_DEL_LAST_CRLF(strTmp)
@@ -867,28 +867,28 @@ ERR_TRAP:
         ' are labelled.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_jkgiRodoJn")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_jkgiRodoJn")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_thkinJkgiRodoJn")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_thkinJkgiRodoJn")
+        If strValue <> "" Then
             strTmp += "月平均時間外労働時間" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_sanrokuKyotei")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_sanrokuKyotei")
+        If strValue <> "" Then
             strTmp += "３６協定における特別条項" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_tkbsNaJijo")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_tkbsNaJijo")
+        If strValue <> "" Then
             strTmp += "特別な事情・期間等" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -908,16 +908,16 @@ ERR_TRAP:
         ' The day count has no label. The "相談可" value is labelled.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shuRdNisu")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shuRdNisu")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shuRdNisuSodanKa")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shuRdNisuSodanKa")
+        If strValue <> "" Then
             strTmp += "相談可" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -937,29 +937,29 @@ ERR_TRAP:
         ' All four holiday values are labelled.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_kyjs")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_kyjs")
+        If strValue <> "" Then
             strTmp += "休日" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shukFtskSei")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shukFtskSei")
+        If strValue <> "" Then
             strTmp += "週休二日制" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_kyjsSnta")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_kyjsSnta")
+        If strValue <> "" Then
             strTmp += "その他" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_nenjiYukyu")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_nenjiYukyu")
+        If strValue <> "" Then
             strTmp += "６ヶ月経過後の年次有給休暇日数" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -979,16 +979,16 @@ ERR_TRAP:
         ' ID_tskinSd has no label. The years of service value is labelled.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_tskinSd")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_tskinSd")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_tskinSdKinzokuNensu")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_tskinSdKinzokuNensu")
+        If strValue <> "" Then
             strTmp += "勤続年数" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -1007,16 +1007,16 @@ ERR_TRAP:
         ' ID_tnsei has no label. The age value is labelled.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_tnsei")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_tnsei")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_tnseiTeinenNenrei")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_tnseiTeinenNenrei")
+        If strValue <> "" Then
             strTmp += "定年年齢" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -1037,16 +1037,16 @@ ERR_TRAP:
         ' function filled them.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_saiKoyoSd")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_saiKoyoSd")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_saiKoyoSdJgnNenrei")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_saiKoyoSdJgnNenrei")
+        If strValue <> "" Then
             strTmp += "上限年齢" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -1067,16 +1067,16 @@ ERR_TRAP:
         ' Same layout as FNC_再雇用制度: an unlabelled value, then "上限年齢".
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_kmec")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_kmec")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_kmecJgnNenrei")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_kmecJgnNenrei")
+        If strValue <> "" Then
             strTmp += "上限年齢" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -1096,16 +1096,16 @@ ERR_TRAP:
         ' An unlabelled value, then the labelled housing note.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_nkj")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_nkj")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_nkjTkjk")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_nkjTkjk")
+        If strValue <> "" Then
             strTmp += "住宅に関する特記事項" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -1125,16 +1125,16 @@ ERR_TRAP:
         ' An unlabelled value, then the labelled childcare note.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_riyoKanoTkjShst")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_riyoKanoTkjShst")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_tkjShstTkjk")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_tkjShstTkjk")
+        If strValue <> "" Then
             strTmp += "託児施設に関する特記事項" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -1155,29 +1155,29 @@ ERR_TRAP:
         ' FNC_就業場所, but it belongs to a headcount value.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_jgisKigyoZentai")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_jgisKigyoZentai")
+        If strValue <> "" Then
             strTmp += "企業全体" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_jgisShgBs")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_jgisShgBs")
+        If strValue <> "" Then
             strTmp += "就業場所" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_jgisUchiJosei")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_jgisUchiJosei")
+        If strValue <> "" Then
             strTmp += "うち女性" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_jgisUchiPart")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_jgisUchiPart")
+        If strValue <> "" Then
             strTmp += "うちパート" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -1197,17 +1197,17 @@ ERR_TRAP:
         ' Both values are labelled. Either one may appear alone.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_yshk")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_yshk")
+        If strValue <> "" Then
             strTmp += "役職" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_dhshaMei")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_dhshaMei")
+        If strValue <> "" Then
             strTmp += "代表者名" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -1227,17 +1227,17 @@ ERR_TRAP:
         ' present.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_fltmShgKisoku")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_fltmShgKisoku")
+        If strValue <> "" Then
             strTmp += "フルタイムに適用される就業規則" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_partShgKisoku")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_partShgKisoku")
+        If strValue <> "" Then
             strTmp += "パートタイムに適用される就業規則" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -1256,22 +1256,22 @@ ERR_TRAP:
         ' The count has no label. Both reason values are labelled.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_saiyoNinsu")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_saiyoNinsu")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_boshuRy")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_boshuRy")
+        If strValue <> "" Then
             strTmp += "募集理由" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_sntaNoBoshuRy")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_sntaNoBoshuRy")
+        If strValue <> "" Then
             strTmp += "その他の募集理由" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -1290,23 +1290,23 @@ ERR_TRAP:
         ' All three notification values are labelled.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_selectKekkaTsuch")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_selectKekkaTsuch")
+        If strValue <> "" Then
             strTmp += "選考結果通知のタイミング" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shoruiSelectKekka")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shoruiSelectKekka")
+        If strValue <> "" Then
             strTmp += "書類選考結果通知" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_mensetsuSelectKekka")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_mensetsuSelectKekka")
+        If strValue <> "" Then
             strTmp += "面接選考結果通知" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -1325,16 +1325,16 @@ ERR_TRAP:
         ' An unlabelled value, then the labelled "その他の選考日時等".
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_selectNichijiTo")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_selectNichijiTo")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_sntaNoSelectNichijiTo")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_sntaNoSelectNichijiTo")
+        If strValue <> "" Then
             strTmp += "その他の選考日時等" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -1354,33 +1354,33 @@ ERR_TRAP:
         ' travel time follow with labels.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_selectBsYubinNo")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_selectBsYubinNo")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_selectBsJusho")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_selectBsJusho")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_selectBsMyorEki")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_selectBsMyorEki")
+        If strValue <> "" Then
             strTmp += "最寄り駅" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_selectBsMyorEkiKotsuShudan")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_selectBsMyorEkiKotsuShudan")
+        If strValue <> "" Then
             strTmp += "最寄り駅から選考場所までの交通手段" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_selectBsShyoJn")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_selectBsShyoJn")
+        If strValue <> "" Then
             strTmp += "所要時間" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -1400,41 +1400,41 @@ ERR_TRAP:
         ' reads as part of that block only when ID_yusoNoSofuBsYubinNo is present.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_oboShoruitou")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_oboShoruitou")
+        If strValue <> "" Then
             strTmp += "応募書類等" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_sntaNoOboShorui")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_sntaNoOboShorui")
+        If strValue <> "" Then
             strTmp += "その他の応募書類" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_oboShoruiNoSofuHoho")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_oboShoruiNoSofuHoho")
+        If strValue <> "" Then
             strTmp += "応募書類の送付方法" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_sntaNoSofuHoho")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_sntaNoSofuHoho")
+        If strValue <> "" Then
             strTmp += "その他の送付方法" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_yusoNoSofuBsYubinNo")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_yusoNoSofuBsYubinNo")
+        If strValue <> "" Then
             strTmp += "郵送の送付場所" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_yusoNoSofuBsJusho")
+        strValue = FNC_GetElementById_TextContent(objO, "ID_yusoNoSofuBsJusho")
         ' Unlabelled, so it depends on the preceding lookup for its heading.
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -1454,47 +1454,47 @@ ERR_TRAP:
         ' All seven contact values are labelled, in the fixed order they are looked up.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_ttsYkm")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_ttsYkm")
+        If strValue <> "" Then
             strTmp += "課係名、役職名" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_ttsTtsKana")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_ttsTtsKana")
+        If strValue <> "" Then
             strTmp += "担当者（カタカナ）" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_ttsTts")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_ttsTts")
+        If strValue <> "" Then
             strTmp += "担当者" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_ttsTel")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_ttsTel")
+        If strValue <> "" Then
             strTmp += "電話番号" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_ttsNaisen")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_ttsNaisen")
+        If strValue <> "" Then
             strTmp += "内線" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_ttsFax")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_ttsFax")
+        If strValue <> "" Then
             strTmp += "ＦＡＸ" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_ttsEmail")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_ttsEmail")
+        If strValue <> "" Then
             strTmp += "Ｅメール" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -1515,29 +1515,29 @@ ERR_TRAP:
         ' The count and the three representative sites are labelled, each only when present.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shtnKssu")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shtnKssu")
+        If strValue <> "" Then
             strTmp += "箇所数" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shtn1")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shtn1")
+        If strValue <> "" Then
             strTmp += "代表的な支店・営業所・工場等１" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shtn2")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shtn2")
+        If strValue <> "" Then
             strTmp += "代表的な支店・営業所・工場等２" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shtn3")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shtn3")
+        If strValue <> "" Then
             strTmp += "代表的な支店・営業所・工場等３" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
         '最終行の改行コード削除
@@ -1558,40 +1558,40 @@ ERR_TRAP:
         ' values are joined.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_nensho1Nen")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_nensho1Nen")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
         ' Unlabelled and kept on its own line, unlike the second and third amounts.
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_nensho1")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_nensho1")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_nensho2Nen")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
-        End If
-        '最終行の改行コード削除
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then strTmp = FNC_DEL_LAST_CRLF(strTmp)
-
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_nensho2")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
-        End If
-
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_nensho3Nen")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_nensho2Nen")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then strTmp = FNC_DEL_LAST_CRLF(strTmp)
+        If strValue <> "" Then strTmp = FNC_DEL_LAST_CRLF(strTmp)
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_nensho3")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        strValue = FNC_GetElementById_TextContent(objO, "ID_nensho2")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
+        End If
+
+        strValue = FNC_GetElementById_TextContent(objO, "ID_nensho3Nen")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
+        End If
+        '最終行の改行コード削除
+        If strValue <> "" Then strTmp = FNC_DEL_LAST_CRLF(strTmp)
+
+        strValue = FNC_GetElementById_TextContent(objO, "ID_nensho3")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_年商 = FNC_DEL_LAST_CRLF(strTmp)
@@ -1610,23 +1610,23 @@ ERR_TRAP:
         ' Up to three labelled partners, numbered by the label and not by position in the output.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_stsk1")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_stsk1")
+        If strValue <> "" Then
             strTmp += "主要取引先１" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_stsk2")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_stsk2")
+        If strValue <> "" Then
             strTmp += "主要取引先２" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_stsk3")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_stsk3")
+        If strValue <> "" Then
             strTmp += "主要取引先３" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_主要取引先 = FNC_DEL_LAST_CRLF(strTmp)
@@ -1644,23 +1644,23 @@ ERR_TRAP:
         ' Up to three labelled related companies, numbered by the label.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_kksh1")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_kksh1")
+        If strValue <> "" Then
             strTmp += "関連会社１" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_kksh2")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_kksh2")
+        If strValue <> "" Then
             strTmp += "関連会社２" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_kksh3")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_kksh3")
+        If strValue <> "" Then
             strTmp += "関連会社３" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_関連会社 = FNC_DEL_LAST_CRLF(strTmp)
@@ -1678,16 +1678,16 @@ ERR_TRAP:
         ' An unlabelled value, then the labelled description.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shokumuKyuSd")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shokumuKyuSd")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_shokumuKyuSdNoNy")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_shokumuKyuSdNoNy")
+        If strValue <> "" Then
             strTmp += "職務給制度の内容" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_職務給制度 = FNC_DEL_LAST_CRLF(strTmp)
@@ -1705,16 +1705,16 @@ ERR_TRAP:
         ' An unlabelled value, then the labelled description.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_fukushokuSd")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_fukushokuSd")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_fukushokuSdNoNy")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_fukushokuSdNoNy")
+        If strValue <> "" Then
             strTmp += "復職制度の内容" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_復職制度 = FNC_DEL_LAST_CRLF(strTmp)
@@ -1732,17 +1732,17 @@ ERR_TRAP:
         ' Both training values are labelled.
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_knsSdNoSsinIgaiNoRiyo")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_knsSdNoSsinIgaiNoRiyo")
+        If strValue <> "" Then
             strTmp += "研修制度の正社員以外の利用" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_knsSdNy")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_knsSdNy")
+        If strValue <> "" Then
             strTmp += "研修制度の内容" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_研修制度 = FNC_DEL_LAST_CRLF(strTmp)
@@ -1760,16 +1760,16 @@ ERR_TRAP:
         ' An unlabelled value, then the labelled "手すりの設置".
         On Error GoTo ERR_TRAP
         Dim strTmp As String = "" '戻り値
-        Dim strKaigyousuruKaigyousu_id_テスト As String = ""
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_kaidanTesuri")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+        Dim strValue As String = ""
+        strValue = FNC_GetElementById_TextContent(objO, "ID_kaidanTesuri")
+        If strValue <> "" Then
+            strTmp += strValue & vbCrLf
         End If
 
-        strKaigyousuruKaigyousu_id_テスト = FNC_GetElementById_TextContent(objO, "ID_tesuriSechi")
-        If strKaigyousuruKaigyousu_id_テスト <> "" Then
+        strValue = FNC_GetElementById_TextContent(objO, "ID_tesuriSechi")
+        If strValue <> "" Then
             strTmp += "手すりの設置" & vbCrLf
-            strTmp += strKaigyousuruKaigyousu_id_テスト & vbCrLf
+            strTmp += strValue & vbCrLf
         End If
         '最終行の改行コード削除
         FNC_階段の手すり = FNC_DEL_LAST_CRLF(strTmp)
