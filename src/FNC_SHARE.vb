@@ -74,10 +74,7 @@ catchL0:
     End Function
     Function FNC_西暦(strS As String) As String
         On Error GoTo catchL0
-        Dim date_date1 As Date
-
-        date_date1 = Date.Parse(strS)
-        FNC_西暦 = date_date1.ToLongDateString()
+        FNC_西暦 = Date.Parse(strS).ToLongDateString()
         Exit Function
 catchL0:
         SUB_ERROR_CHK("MD_FNC_SHARE", "FNC_西暦", Err.Number, Err.Description, Nothing)
